@@ -1,0 +1,40 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+' The board stand-in linked as COM18 in the current folder, and a Form1 that has opened it with
+' Abrir Porta, as a person would.
+Public Class Board
+    Implements IDisposable
+
+    Public ReadOnly Form As New Form1()
+    ReadOnly stub As Process
+
+    Public Sub New(ParamArray settings() As String)
+        stub = Process.Start(New ProcessStartInfo("mono", """" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "MD25Stub.exe") & """ " & String.Join(" ", settings)) With {
+            .UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True})
+        Taken()
+        Click("btnInicializar")
+    End Sub
+
+    ' A control of the form by its name, late bound.
+    Default Public ReadOnly Property Item(name As String) As Object
+        Get
+            Return Form.Controls(name)
+        End Get
+    End Property
+
+    Public Sub Click(name As String)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Form.Controls(name), {EventArgs.Empty})
+    End Sub
+
+    ' The next line the stand-in printed: the command it took.
+    Public Function Taken() As String
+        Dim line = stub.StandardOutput.ReadLineAsync()
+        Assert.True(line.Wait(10000), "the stand-in printed nothing")
+        Return line.Result
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        stub.Kill()
+        Form.Dispose()
+    End Sub
+End Class
