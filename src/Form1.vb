@@ -9,8 +9,14 @@ Public Class Form1
         Using com2 As IO.Ports.SerialPort = _
             My.Computer.Ports.OpenSerialPort("COM7")
 
+            ' The data ends when no line comes in within the read timeout.
+            com2.ReadTimeout = 1000
             Do
-                Incoming = com2.ReadLine()
+                Try
+                    Incoming = com2.ReadLine()
+                Catch ex As TimeoutException
+                    Incoming = Nothing
+                End Try
                 If Incoming Is Nothing Then
                     Exit Do
                 Else
@@ -268,7 +274,7 @@ Public Class Form1
         comando(0) = Chr(38)
         com.Write(comando, 0, 1)
         ' The board's value is in tenths, so 121 shows as 12.1.
-        v = com.ReadChar / 10
+        v = com.ReadByte() / 10
         lbl_get_volts.Text = v
     End Sub
 
@@ -279,7 +285,7 @@ Public Class Form1
         com.Write(comando, 0, 1)
         comando(0) = Chr(39)
         com.Write(comando, 0, 1)
-        i = com.ReadChar / 10
+        i = com.ReadByte() / 10
         lbl_get_current_1.Text = i
 
     End Sub
@@ -291,7 +297,7 @@ Public Class Form1
         com.Write(comando, 0, 1)
         comando(0) = Chr(40)
         com.Write(comando, 0, 1)
-        i = com.ReadChar / 10
+        i = com.ReadByte() / 10
         lbl_get_current_2.Text = i
     End Sub
 
@@ -303,7 +309,7 @@ Public Class Form1
         comando(0) = Chr(41)
         com.Write(comando, 0, 1)
         ' The returned Integer becomes its decimal digits in the String.
-        v = com.ReadChar
+        v = com.ReadByte()
         lbl_get_version.Text = v
 
     End Sub
@@ -315,7 +321,7 @@ Public Class Form1
         com.Write(comando, 0, 1)
         comando(0) = Chr(42)
         com.Write(comando, 0, 1)
-        a = com.ReadChar
+        a = com.ReadByte()
         lbl_get_acceleration.Text = a
     End Sub
 
@@ -326,7 +332,7 @@ Public Class Form1
         com.Write(comando, 0, 1)
         comando(0) = Chr(43)
         com.Write(comando, 0, 1)
-        mode = com.ReadChar
+        mode = com.ReadByte()
         lbl_get_mode.Text = mode
 
     End Sub

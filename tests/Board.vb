@@ -1,7 +1,7 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-' The board stand-in linked as COM18 in the current folder, and a Form1 that has opened it with
-' Abrir Porta, as a person would.
+' The board stand-in linked as a port in the current folder (COM18, the COM box's start value, unless
+' port=NAME says otherwise), and a Form1.
 Public Class Board
     Implements IDisposable
 
@@ -12,7 +12,6 @@ Public Class Board
         stub = Process.Start(New ProcessStartInfo("mono", """" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "MD25Stub.exe") & """ " & String.Join(" ", settings)) With {
             .UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True})
         Taken()
-        Click("btnInicializar")
     End Sub
 
     ' A control of the form by its name, late bound.
@@ -24,6 +23,12 @@ Public Class Board
 
     Public Sub Click(name As String)
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Form.Controls(name), {EventArgs.Empty})
+    End Sub
+
+    ' A line of text that the stand-in sends on the port.
+    Public Sub Type(line As String)
+        stub.StandardInput.WriteLine(line)
+        stub.StandardInput.Flush()
     End Sub
 
     ' The next line the stand-in printed: the command it took.

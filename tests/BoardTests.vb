@@ -3,6 +3,7 @@ Public Class BoardTests
     <Fact>
     Public Sub ButtonsSwapAndPortOpensWithTheBoardsSettings()
         Using board As New Board()
+            board.Click("btnInicializar")
             Dim com As IO.Ports.SerialPort = GetType(Form1).GetField("com", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(board.Form)
             Assert.True(com.IsOpen)
             Assert.Equal({38400, 8, IO.Ports.StopBits.Two, IO.Ports.Parity.None, 1252}, {com.BaudRate, com.DataBits, com.StopBits, com.Parity, com.Encoding.CodePage})
@@ -32,6 +33,7 @@ Public Class BoardTests
     <Fact>
     Public Sub SpeedsSentAreReadBack()
         Using board As New Board()
+            board.Click("btnInicializar")
             board("UpDownRE").Value = 200
             board("UpDownRD").Value = 60
             board.Click("btnEnviarUpDown")
@@ -46,6 +48,7 @@ Public Class BoardTests
     <Fact>
     Public Sub AccelerationAndModeSetAreReadBack()
         Using board As New Board()
+            board.Click("btnInicializar")
             board("UpDownAcceleration").Value = 9
             board("UpDownMode").Value = 3
             board.Click("btn_set_acceleration")
@@ -60,6 +63,7 @@ Public Class BoardTests
     <Fact>
     Public Sub EachEncoderShowsItsLowThreeBytes()
         Using board As New Board("encoder1=66051", "encoder2=16777474")
+            board.Click("btnInicializar")
             board.Click("btn_get_encoder_1")
             board.Click("btn_get_encoder_2")
             Assert.Equal({"66051", "258"}, {board("lbl_get_encoder_1").Text, board("lbl_get_encoder_2").Text})
@@ -69,6 +73,7 @@ Public Class BoardTests
     <Fact>
     Public Sub BothEncodersAreReadAndReset()
         Using board As New Board("encoder1=66051", "encoder2=258")
+            board.Click("btnInicializar")
             board.Click("btn_get_encoders")
             Assert.Equal({"66051", "258"}, {board("lbl_get_encoder_1").Text, board("lbl_get_encoder_2").Text})
             board.Click("btn_reset_encoders")
@@ -77,22 +82,34 @@ Public Class BoardTests
         End Using
     End Sub
 
+    ' Bytes 128 and 150 are ones that code page 1252 would decode to other characters.
     <Fact>
     Public Sub VoltsCurrentsAndVersionShowInTenthsAndWhole()
-        Using board As New Board("volts=121", "current1=15", "current2=20", "version=2")
+        Using board As New Board("volts=128", "current1=150", "current2=20", "version=2")
+            board.Click("btnInicializar")
             board.Click("btn_get_volts")
             board.Click("btn_get_current_1")
             board.Click("btn_get_current_2")
             board.Click("btn_get_version")
-            Assert.Equal({"12.1", "1.5", "2", "2"}, {board("lbl_get_volts").Text, board("lbl_get_current_1").Text, board("lbl_get_current_2").Text, board("lbl_get_version").Text})
+            Assert.Equal({"12.8", "15", "2", "2"}, {board("lbl_get_volts").Text, board("lbl_get_current_1").Text, board("lbl_get_current_2").Text, board("lbl_get_version").Text})
         End Using
     End Sub
 
     <Fact>
     Public Sub VoltsAndCurrentsAreReadTogether()
         Using board As New Board("volts=121", "current1=15", "current2=20")
+            board.Click("btnInicializar")
             board.Click("btn_get_vi")
             Assert.Equal({"12.1", "1.5", "2"}, {board("lbl_get_volts").Text, board("lbl_get_current_1").Text, board("lbl_get_current_2").Text})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ReceiveSerialDataReturnsTheLinesThatCameIn()
+        Using board As New Board("port=COM7")
+            board.Type("first")
+            board.Type("second")
+            Assert.Equal("first" & vbCrLf & "second" & vbCrLf, board.Form.ReceiveSerialData())
         End Using
     End Sub
 End Class
