@@ -22,7 +22,7 @@ Public Class Board
     End Property
 
     Public Sub Click(name As String)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Form.Controls(name), {EventArgs.Empty})
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Item(name), {EventArgs.Empty})
     End Sub
 
     ' A line of text that the stand-in sends on the port.
